@@ -112,6 +112,10 @@ Partial Public Class frmPhotoMove
         End Try
     End Sub
 
+    Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        ShellOutAndRunExifTool(strCommandLine)
+    End Sub
+
     Private Sub cmdBrowseInput_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdBrowseInput.Click
 
         GroupBox4.Enabled = False

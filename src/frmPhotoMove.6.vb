@@ -38,7 +38,7 @@ Partial Public Class frmPhotoMove
         Process.Start("https://www.norlevio.com/output-folder-structure-help/")
     End Sub
 
-    Private Sub Label7_Click(sender As Object, e As EventArgs) Handles Label7.Click
+    Private Sub Label7_Click(sender As Object, e As EventArgs) Handles Label7.Click, Label9.Click
         Process.Start("https://www.norlevio.com/output-folder-structure-help/")
     End Sub
 
@@ -454,7 +454,7 @@ Partial Public Class frmPhotoMove
         intBoxId = 0
         intThisNum = 0
 
-        strLinesForSplit = strLines.Split(vbCrLf)
+        strLinesForSplit = strLines.Replace(vbCrLf, vbLf).Split(vbLf)
         strLines = ""
 
         '

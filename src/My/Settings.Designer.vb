@@ -451,6 +451,15 @@ Namespace My
                 Me("blnAutomaticallyDoAutoMoveOnStartup") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.vendor.example/www/php/")>  _
+        Public ReadOnly Property VendorUrl() As String
+            Get
+                Return CType(Me("VendorUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

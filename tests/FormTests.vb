@@ -129,4 +129,27 @@ Public Class FormTests
         Assert.Equal(".jpg" & vbTab & "3" & vbCrLf & ".cr2" & vbTab & "1" & vbCrLf & ".   " & vbTab & "1" & vbCrLf & "Total" & vbTab & "5", PhotoMove.My.MyProject.Forms.frmErrorMsg.txtErrorMsg.Text)
     End Sub
 
+    <Fact>
+    Public Sub RegistrationAsksAgainForATooShortEmailOrPassword()
+        Dim frmRegistration As New frmIpnPwd()
+        Dim lstDialogs As New List(Of String)
+
+        For Each strEntered In {({"a@b", "123456"}), ({"me@mail.example", "12345"})}
+            frmRegistration.txtEmail.Text = strEntered(0)
+            frmRegistration.txtPd.Text = strEntered(1)
+            lstDialogs.AddRange(DialogsDuring(Sub() CallPrivate(frmRegistration, "Button1_Click", Nothing, EventArgs.Empty)))
+        Next
+
+        Assert.Equal({"PhotoMove: Please enter your email address as shown in your registration email.", "PhotoMove: Please enter the 6 or 8 digit password you received in your registration email."}, lstDialogs)
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheProgramsNameVersionAndCopyright()
+        Dim frm As frmPhotoMove = NewPhotoMoveForm("", "")
+
+        Dim lstDialogs = DialogsDuring(Sub() CallPrivate(frm, "AboutToolStripMenuItem_Click_1", Nothing, EventArgs.Empty))
+
+        Assert.Equal({"About PhotoMove: OK", "Finds the photos in a folder with ExifTool and copies or moves them into folders sorted by the date each was taken.", "Copyright © 2023", "Version 2.5.0.0", "PhotoMove"}, lstDialogs.Single().Split(vbLf))
+    End Sub
+
 End Class

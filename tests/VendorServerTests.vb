@@ -74,6 +74,18 @@ Public Class VendorServerTests
     End Sub
 
     <Fact>
+    Public Sub ClosingPostsTheErrorReport()
+        Dim frm As frmPhotoMove = NewPhotoMoveForm("", "")
+        StartServer("2.5.0.0")
+        strErrorInfo = "last words" & vbCrLf
+
+        CallPrivate(frm, "frmPhotoMove_FormClosing", frm, New FormClosingEventArgs(CloseReason.UserClosing, False))
+
+        Assert.Equal("last words" & vbCrLf & "Program Terminated Normally" & vbCrLf & vbLf, File.ReadAllText(strReportFile))
+        Assert.Equal("", strErrorInfo)
+    End Sub
+
+    <Fact>
     Public Sub FailedVerificationWithTheDialogCancelledEndsUnregistered()
         Dim strOutput As String = RunChild("recheck")
 

@@ -40,4 +40,24 @@ Public Class FindPhotosTests
         Assert.Equal(0, frm.lbExt.Items.Count)
     End Sub
 
+    <Fact>
+    Public Sub CancelStopsFindPhotos()
+        Dim strIn As String = NewTestFolder()
+        MakePhoto(Path.Combine(strIn, "a1.jpg"), "Canon EOS 7D", "2013:09:16 10:00:00")
+        Dim frm As frmPhotoMove = NewPhotoMoveForm(strIn, NewTestFolder())
+        Dim tmrCancel As New Timer With {.Interval = 1}
+        AddHandler tmrCancel.Tick, Sub()
+                                       tmrCancel.Stop()
+                                       CallPrivate(frm, "cmdCancel_Click_1", Nothing, EventArgs.Empty)
+                                   End Sub
+        tmrCancel.Start()
+
+        FindPhotos(frm)
+
+        Assert.True(blnCancelRun)
+        Assert.Equal({0, 0}, {frm.lbExt.Items.Count, frm.lbModel.Items.Count})
+        Assert.Equal("", frm.lblExifImageCnt.Text)
+        Assert.False(frm.GroupBox4.Enabled)
+    End Sub
+
 End Class

@@ -90,7 +90,7 @@ Module ReportingData
     End Sub
 
     Public Sub CsvClose()
-        swCsv.Close()
+        If swCsv IsNot Nothing Then swCsv.Close()
     End Sub
 
     Public Sub ReadSummaryReportIntoString(ByRef strSummary As String)

@@ -26,10 +26,17 @@ Public Class SpecialClass
         Dim s As IO.StreamReader = ExifTool.StandardOutput
         ' The raw BaseStream is read rather than text from the reader, which would alter the image
         ' bytes.
-        Dim bm As New Bitmap(s.BaseStream)
-        ' Always scaled to 330 by 220, whatever the preview's proportions.
-        frmPhotoMove.pbxTest.Image = bm.GetThumbnailImage(330, 220, Nothing, IntPtr.Zero)
-        ExifTool.Close()
+        Try
+            Using bm As New Bitmap(s.BaseStream)
+                ' Always scaled to 330 by 220, whatever the preview's proportions.
+                frmPhotoMove.pbxTest.Image = bm.GetThumbnailImage(330, 220, Nothing, IntPtr.Zero)
+            End Using
+        Catch ex As Exception
+            ' The file has no preview image, so ExifTool wrote nothing.
+            frmPhotoMove.pbxTest.Image = Nothing
+        Finally
+            ExifTool.Close()
+        End Try
     End Sub
 
 End Class

@@ -57,11 +57,11 @@ Public Class frmAutoMove
         'Check if we are starting up in automove autostart mode
         Application.DoEvents()
         If My.Settings.blnAutomaticallyDoAutoMoveOnStartup Then
-            ' The flag is cleared before the click, so reopening the form in the same session
+            ' The flag is cleared before the run, so reopening the form in the same session
             ' won't start another run. The cleared value is written to disk on close, along with
-            ' the other settings.
+            ' the other settings. The run is called directly, as the form is not visible yet.
             My.Settings.blnAutomaticallyDoAutoMoveOnStartup = False
-            cmdExecuteAutoMove.PerformClick()
+            AutomaticallyRunAndProcessAutoMove(True)
         End If
 
 
@@ -88,11 +88,10 @@ Public Class frmAutoMove
     End Sub
 
     Private Sub txtAutoWatch01_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAutoWatch01.TextChanged
-        ' Setting Text raises TextChanged again. Once trimmed, the repeat pass assigns the same
-        ' text. The setting changes in memory on every edit and is saved to disk only when the
-        ' form closes.
-        txtAutoWatch01.Text = Trim(txtAutoWatch01.Text)
-        My.Settings.AutoMoveWatch01 = txtAutoWatch01.Text
+        ' The box keeps the text as typed, so a space inside a path can be entered; the setting
+        ' gets it trimmed. The setting changes in memory on every edit and is saved to disk only
+        ' when the form closes.
+        My.Settings.AutoMoveWatch01 = Trim(txtAutoWatch01.Text)
     End Sub
 
     Private Sub cmdChooseAutoWatch02_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChooseAutoWatch02.Click
@@ -105,8 +104,7 @@ Public Class frmAutoMove
     End Sub
 
     Private Sub txtAutoWatch02_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAutoWatch02.TextChanged
-        txtAutoWatch02.Text = Trim(txtAutoWatch02.Text)
-        My.Settings.AutoMoveWatch02 = txtAutoWatch02.Text
+        My.Settings.AutoMoveWatch02 = Trim(txtAutoWatch02.Text)
     End Sub
     Private Sub cmdChooseAutoWatch03_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChooseAutoWatch03.Click
 
@@ -118,13 +116,11 @@ Public Class frmAutoMove
     End Sub
 
     Private Sub txtAutoWatch03_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAutoWatch03.TextChanged
-        txtAutoWatch03.Text = Trim(txtAutoWatch03.Text)
-        My.Settings.AutoMoveWatch03 = txtAutoWatch03.Text
+        My.Settings.AutoMoveWatch03 = Trim(txtAutoWatch03.Text)
     End Sub
 
     Private Sub txtAutoWatch04_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAutoWatch04.TextChanged
-        txtAutoWatch04.Text = Trim(txtAutoWatch04.Text)
-        My.Settings.AutoMoveWatch04 = txtAutoWatch04.Text
+        My.Settings.AutoMoveWatch04 = Trim(txtAutoWatch04.Text)
     End Sub
 
     Private Sub cmdChooseAutoWatch04_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChooseAutoWatch04.Click
@@ -136,8 +132,7 @@ Public Class frmAutoMove
         txtAutoWatch04.Text = frmPhotoMove.fbdInput.SelectedPath
     End Sub
     Private Sub txtAutoWatch05_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAutoWatch05.TextChanged
-        txtAutoWatch05.Text = Trim(txtAutoWatch05.Text)
-        My.Settings.AutoMoveWatch05 = txtAutoWatch05.Text
+        My.Settings.AutoMoveWatch05 = Trim(txtAutoWatch05.Text)
     End Sub
 
     Private Sub cmdChooseAutoWatch05_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChooseAutoWatch05.Click
@@ -160,8 +155,7 @@ Public Class frmAutoMove
     End Sub
 
     Private Sub txtAutoDestination_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAutoDestination.TextChanged
-        txtAutoDestination.Text = Trim(txtAutoDestination.Text)
-        My.Settings.AutoMoveDestination = txtAutoDestination.Text
+        My.Settings.AutoMoveDestination = Trim(txtAutoDestination.Text)
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
@@ -334,9 +328,9 @@ Public Class frmAutoMove
                 Else
                     Try
 
-                        ' Overwrite is True, so a file of the same name in the destination is
-                        ' replaced. Every file is counted in move mode, not just new ones.
-                        If blnGoAhead Then My.Computer.FileSystem.MoveFile(objFileInfo.FullName, strDest & "/" & objFileInfo.Name, True)
+                        ' Overwrite is False, so a file of the same name in the destination stops
+                        ' this folder's move with the message below. A dry run counts every file.
+                        If blnGoAhead Then My.Computer.FileSystem.MoveFile(objFileInfo.FullName, strDest & "/" & objFileInfo.Name, False)
                         intC += 1
 
                     Catch ex As Exception

@@ -156,7 +156,7 @@ Partial Public Class frmPhotoMove
                 Case "/structure"
                     Try
                         strArg = Trim(UCase(strParts(1)))
-                        Dim intSelectedStructure As Integer
+                        Dim intSelectedStructure As Integer = -1
                         ' Starts as an error and is cleared only when a combo item carries the
                         ' chosen structure number.
                         blnError = True

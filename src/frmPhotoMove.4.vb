@@ -237,10 +237,10 @@ Partial Public Class frmPhotoMove
             End If
 
             If InStr(strEx, "The file or directory is corrupted and unreadable") > 0 Then
-                AddThisToErrorReport("The file or directory is corrupted and unreadable in " & Dir() & vbCrLf & vbCrLf & "Please check your folder paths." & vbCrLf)
+                AddThisToErrorReport("The file or directory is corrupted and unreadable in " & strParentDir & vbCrLf & vbCrLf & "Please check your folder paths." & vbCrLf)
                 AddThisToErrorReport(ex.Message & vbCrLf)
                 If blnSupressFurtherErrorMsgs = False Then
-                    frmShowUserOnError.txtErrorMsg.Text = "The file or directory is corrupted and unreadable in " & Dir() & vbCrLf & vbCrLf & "Please check your folder paths."
+                    frmShowUserOnError.txtErrorMsg.Text = "The file or directory is corrupted and unreadable in " & strParentDir & vbCrLf & vbCrLf & "Please check your folder paths."
                     frmShowUserOnError.txtErrorMsg.SelectionStart = 0
                     frmShowUserOnError.txtErrorMsg.SelectionLength = 0
                     frmShowUserOnError.ShowDialog()
@@ -252,9 +252,9 @@ Partial Public Class frmPhotoMove
 
             If InStr(strEx, "Illegal characters in path") > 0 Then
                 AddThisToErrorReport("Illegal characters in this path:" & vbCrLf)
-                AddThisToErrorReport("[" & Dir() & "]" & vbCrLf & vbCrLf)
+                AddThisToErrorReport("[" & strParentDir & "]" & vbCrLf & vbCrLf)
                 If blnSupressFurtherErrorMsgs = False Then
-                    frmShowUserOnError.txtErrorMsg.Text = "Illegal characters in this path:" & vbCrLf & "[" & Dir() & "]"
+                    frmShowUserOnError.txtErrorMsg.Text = "Illegal characters in this path:" & vbCrLf & "[" & strParentDir & "]"
                     frmShowUserOnError.txtErrorMsg.SelectionStart = 0
                     frmShowUserOnError.txtErrorMsg.SelectionLength = 0
                     frmShowUserOnError.ShowDialog()
@@ -288,6 +288,8 @@ Partial Public Class frmPhotoMove
                 ' I want to exit this sub and stop processing if we get to this error
                 Exit Sub
             End If
+            ' A skipped folder's files are not listed either.
+            If blnSkip Then Exit Sub
         End Try
 
         If blnCancelRun Then
@@ -675,7 +677,7 @@ NextSectionOfCode:
                         strExtensionsWithOutDate = strExtensionsWithOutDate & strFilenameExtension
                     End If
                     strModelWithOutDate = strModelFormatted & "|"
-                    If InStr(strModelsWithOutDate, strModelWithOutDate) = 0 Then
+                    If InStr("|" & strModelsWithOutDate, "|" & strModelWithOutDate) = 0 Then
                         strModelsWithOutDate = strModelsWithOutDate & strModelWithOutDate
                     End If
 

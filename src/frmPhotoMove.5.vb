@@ -144,7 +144,8 @@ Partial Public Class frmPhotoMove
             ' rows, and a blank line.
             objStreamWriter = My.Computer.FileSystem.OpenTextFileWriter(strTmp & "\ExtensionCount.csv", False)
         Catch SearchStreamWriterEx As Exception
-            Return
+            ' The lists are still filled; only the file is left out.
+            objStreamWriter = StreamWriter.Null
         End Try
 
         pnlShowWhenRecursing.Visible = False
@@ -189,7 +190,7 @@ Partial Public Class frmPhotoMove
             If File.Exists(strPathToFilenamesWithOutValidExifDates) Then
                 For Each strRecord In File.ReadLines(strPathToFilenamesWithOutValidExifDates)
                     strComp = LCase(strRecord)
-                    If InStr(strComp, "" & strTmp & vbTab) <> 0 Then 'Wanted to add the tab to ensure that it matched only one item
+                    If InStr(strComp, vbTab & strTmp & vbTab) <> 0 Then 'Wanted to add the tab to ensure that it matched only one item
                         intSearchLen = intSearchLen + 1
                     End If
                     intValidCount = intValidCount + 1
@@ -313,7 +314,7 @@ Partial Public Class frmPhotoMove
                 strExifArray = strRecord.Split(New Char() {"|"})
                 ' Builds a distinct model list from the third "|" field. Every record in this file
                 ' needs at least three fields, or the index throws.
-                If InStr(strTmp, "" & strExifArray(2) & "|") = 0 Then
+                If InStr("|" & strTmp, "|" & strExifArray(2) & "|") = 0 Then
                     strTmp = strTmp & strExifArray(2) & "|"
                 End If
             Next
@@ -497,7 +498,7 @@ Partial Public Class frmPhotoMove
     ''' repeated suffixes across collisions.
     ''' </summary>
     Private Sub GetDuplicateCounterString(ByRef strFullPathWithoutExtension As String, ByRef intDupCount As Integer)
-        Dim intReturn As Integer = InStr(strFullPathWithoutExtension, "-Duplicate") 'Look for this string
+        Dim intReturn As Integer = InStrRev(strFullPathWithoutExtension, "-Duplicate") 'Look for the last one
         ' The suffix "-Duplicate" plus five digits is 15 characters, so a path of length L that
         ' already ends with it has the suffix starting at position L - 14 (InStr is 1-based). For
         ' example, "IMG-Duplicate00003" has length 18, the suffix starts at 4, and Left(..., 3)

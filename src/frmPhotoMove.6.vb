@@ -20,6 +20,7 @@ Partial Public Class frmPhotoMove
         ' back. On success blnMoveOrCopyThisFile keeps whatever the caller set.
         Try
             fiThisFileInfo = My.Computer.FileSystem.GetFileInfo(strFullPathAndFilename)
+            If Not fiThisFileInfo.Exists Then Throw New FileNotFoundException()
             strFileName = fiThisFileInfo.Name
         Catch ex As Exception
             AddThisToErrorReport("Error reading this file: " & strFullPathAndFilename & vbCrLf)
@@ -296,8 +297,9 @@ Partial Public Class frmPhotoMove
         Dim strExt As String
         strExt = ""
 
-        ' If the subfolders cannot be listed, the error is shown and this folder's files are
-        ' still counted. An error from GetFiles is not caught here and goes to the caller.
+        ' If the subfolders cannot be listed, the error is shown and this folder is skipped, so
+        ' its parent goes on with the next subfolder. An error from GetFiles is not caught here
+        ' and goes to the caller.
         Try
             For Each SubFolder As String In Directory.GetDirectories(strParentDir)
                 If chkIncludeSubfolders.Checked Then
@@ -314,6 +316,7 @@ Partial Public Class frmPhotoMove
         Catch ex As Exception
 
             MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         DirectoryFileInfo = New DirectoryInfo(strParentDir)

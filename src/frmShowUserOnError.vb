@@ -6,6 +6,8 @@ Public Class frmShowUserOnError
     Private Sub chkSupress01_CheckedChanged(sender As Object, e As EventArgs) Handles chkSupress01.CheckedChanged
         If chkSupress01.Checked Then
             Glob.blnSupressFurtherErrorMsgs = True
+        Else
+            Glob.blnSupressFurtherErrorMsgs = False
         End If
     End Sub
 End Class

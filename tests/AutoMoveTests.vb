@@ -35,12 +35,43 @@ Public Class AutoMoveTests
         Assert.Equal({"a.jpg=a", "b.jpg=old b", "c.jpg=c"}, Names(strDest))
         Assert.Equal({"a.jpg=a", "b.jpg=b", "desktop.ini=ini"}, Names(strWatch1))
 
+        For Each strFile In Directory.GetFiles(strDest)
+            File.Delete(strFile)
+        Next
+        File.Move(Path.Combine(strWatch2, "c.jpg"), Path.Combine(strWatch2, "a.jpg"))
         frmAuto.rbMove.Checked = True
-        CallPrivate(frmAuto, "cmdExecuteAutoMove_Click", Nothing, EventArgs.Empty)
-        Assert.Equal("3 Files Moved", frmAuto.lblInfo.Text)
-        Assert.Equal({"a.jpg=a", "b.jpg=b", "c.jpg=c"}, Names(strDest))
+        Dim lstDialogs = DialogsDuring(Sub() CallPrivate(frmAuto, "cmdExecuteAutoMove_Click", Nothing, EventArgs.Empty))
+        Assert.Equal("2 Files Moved", frmAuto.lblInfo.Text)
+        Assert.StartsWith("PhotoMove: AutoMove move error: ", lstDialogs.Single())
+        Assert.Equal({"a.jpg=a", "b.jpg=b"}, Names(strDest))
         Assert.Equal({"desktop.ini=ini"}, Names(strWatch1))
-        Assert.Empty(Names(strWatch2))
+        Assert.Equal({"a.jpg=c"}, Names(strWatch2))
+    End Sub
+
+    <Fact>
+    Public Sub AutoMoveRunsAtStartupOnTheFoldersTypedIntoItsBoxes()
+        Dim strWatch1 As String = Path.Combine(NewTestFolder(), "My Photos"), strDest As String = Path.Combine(NewTestFolder(), "All Photos")
+        Directory.CreateDirectory(strWatch1)
+        Directory.CreateDirectory(strDest)
+        File.WriteAllText(Path.Combine(strWatch1, "a.jpg"), "a")
+        Dim frmTyped As frmAutoMove = AutoMoveWindow("", "", "")
+        For Each chrTyped As Char In strWatch1
+            frmTyped.txtAutoWatch01.Text &= chrTyped
+        Next
+        For Each chrTyped As Char In strDest
+            frmTyped.txtAutoDestination.Text &= chrTyped
+        Next
+        PhotoMove.My.Settings.rbCopy = False
+        PhotoMove.My.Settings.blnAutomaticallyDoAutoMoveOnStartup = True
+        Dim frmAuto As New frmAutoMove()
+
+        Dim lstDialogs = DialogsDuring(AddressOf frmAuto.Show)
+
+        Assert.Empty(lstDialogs)
+        Assert.Equal("1 Files Moved", frmAuto.lblInfo.Text)
+        Assert.Equal({"a.jpg=a"}, Names(strDest))
+        Assert.False(PhotoMove.My.Settings.blnAutomaticallyDoAutoMoveOnStartup)
+        frmAuto.Close()
     End Sub
 
     <Fact>

@@ -20,9 +20,11 @@ Public Class CommandLineTests
         Dim strFree As String = RunChild("/structure:YM /s:" & strIn)
         Environment.SetEnvironmentVariable("PHOTOMOVE_EDITION", Nothing)
         Dim strUnknown As String = RunChild("/c /bogus /s:" & strIn)
+        Dim strBadStructure As String = RunChild("/structure:YQ /s:" & strIn)
 
         Assert.StartsWith("Dialog: The /structure command line option is not available in the Free Version of PhotoMove" & vbLf & "Dialog: Close" & vbLf & "PhotoMove 2 Pro enables all options:", strFree)
         Assert.StartsWith("Dialog: Invalid Command Line argument: /bogus" & vbCrLf & vbCrLf & "Program terminating." & vbLf & "Registered", strUnknown)
+        Assert.StartsWith("Dialog: Invalid Command Line argument: /structure:YQ (Invalid Output Folder Structure.)" & vbCrLf, strBadStructure)
     End Sub
 
 End Class

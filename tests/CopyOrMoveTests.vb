@@ -146,7 +146,7 @@ Public Class CopyOrMoveTests
 
         Assert.Equal({"2013/2013_09/2013_09_16/kept.jpg"}, FilesUnder(strOut))
         Assert.Contains("Error: ", SummaryReport(frm))
-        Assert.Contains("Could not copy " & strIn & "/gone.jpg", strErrorInfo)
+        Assert.Contains("Error reading this file: " & strIn & "/gone.jpg", strErrorInfo)
     End Sub
 
     <Fact>

@@ -27,6 +27,24 @@ Public Class FindPhotosTests
     End Sub
 
     <Fact>
+    Public Sub FindFillsTheListsWhenExtensionCountCsvCannotBeWritten()
+        Dim strIn As String = NewTestFolder()
+        MakePhoto(Path.Combine(strIn, "a1.jpg"), "Canon EOS 7D", "2013:09:16 10:00:00")
+        Dim frm As frmPhotoMove = NewPhotoMoveForm(strIn, NewTestFolder())
+        Dim strCsv As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "ExtensionCount.csv")
+        File.Delete(strCsv)
+        Directory.CreateDirectory(strCsv)
+        Try
+            Assert.False(FindPhotos(frm))
+        Finally
+            Directory.Delete(strCsv)
+        End Try
+
+        Assert.Equal({".jpg (1)"}, frm.lbExt.CheckedItems.Cast(Of String))
+        Assert.Equal({"Canon EOS 7D (1)"}, frm.lbModel.CheckedItems.Cast(Of String))
+    End Sub
+
+    <Fact>
     Public Sub FindRefusesTheInputFolderAsOutputFolder()
         Dim strIn As String = NewTestFolder()
         MakePhoto(Path.Combine(strIn, "a1.jpg"), "Canon EOS 7D", "2013:09:16 10:00:00")

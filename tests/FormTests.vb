@@ -127,6 +127,22 @@ Public Class FormTests
 
         Assert.Equal({"Extension Counts: Close"}, lstDialogs.Select(Function(s) s.Split(vbLf)(0)))
         Assert.Equal(".jpg" & vbTab & "3" & vbCrLf & ".cr2" & vbTab & "1" & vbCrLf & ".   " & vbTab & "1" & vbCrLf & "Total" & vbTab & "5", PhotoMove.My.MyProject.Forms.frmErrorMsg.txtErrorMsg.Text)
+
+        frm.txtInputDir.Text = ""
+        lstDialogs = DialogsDuring(Sub() CallPrivate(frm, "Button3_Click", Nothing, EventArgs.Empty))
+
+        Assert.Equal({"PhotoMove: The specified path is not of a legal form (empty).", "Extension Counts: Close"}, lstDialogs.Select(Function(s) s.Split(vbLf)(0)))
+        Assert.Equal("Total" & vbTab & "0", PhotoMove.My.MyProject.Forms.frmErrorMsg.txtErrorMsg.Text)
+    End Sub
+
+    <Fact>
+    Public Sub APhotoWithoutAPreviewShowsNoPreview()
+        Dim strPhoto As String = Path.Combine(NewTestFolder(), "a.jpg")
+        MakePhoto(strPhoto, "Canon EOS 7D", "2013:09:16 10:00:00")
+
+        Call New SpecialClass().GetImage(strPhoto)
+
+        Assert.Null(PhotoMove.My.MyProject.Forms.frmPhotoMove.pbxTest.Image)
     End Sub
 
     <Fact>

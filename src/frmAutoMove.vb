@@ -10,7 +10,7 @@ Public Class frmAutoMove
     ''' Running count for one run across all five watch folders. It is reset at the start of each
     ''' run and only shown once every folder is done.
     ''' </summary>
-    Dim intC As Integer = 0
+    Dim intFileCount As Integer = 0
 
     Private Sub frmAutoMove_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -214,7 +214,7 @@ Public Class frmAutoMove
         Dim blnOK As Boolean = False
 
         'Execute the copy or the move
-        intC = 0
+        intFileCount = 0
 
         lblInfo.Visible = True
 
@@ -254,18 +254,18 @@ Public Class frmAutoMove
 
         If rbCopy.Checked Then
             If blnGoAhead Then
-                lblInfo.Text = intC.ToString & " Files Copied"
+                lblInfo.Text = intFileCount.ToString & " Files Copied"
             Else
-                lblInfo.Text = intC.ToString & " Files To Be Copied"
+                lblInfo.Text = intFileCount.ToString & " Files To Be Copied"
             End If
         Else
             If blnGoAhead Then
-                lblInfo.Text = intC.ToString & " Files Moved"
+                lblInfo.Text = intFileCount.ToString & " Files Moved"
             Else
-                lblInfo.Text = intC.ToString & " Files To Be Moved"
+                lblInfo.Text = intFileCount.ToString & " Files To Be Moved"
             End If
         End If
-        If intC = 0 Then
+        If intFileCount = 0 Then
             ' Added whenever the count is zero, in move mode as well as copy mode.
             lblInfo.Text = lblInfo.Text & " - No new files found."
         End If
@@ -278,15 +278,15 @@ Public Class frmAutoMove
     ''' <summary>
     ''' Handles only the files directly in strSrc, not its subfolders. An invalid source shows a
     ''' message and returns, and the caller then goes on to the next watch folder. On the first copy
-    ''' or move error the remaining files in this folder are skipped. intC keeps the files already
-    ''' counted.
+    ''' or move error the remaining files in this folder are skipped. intFileCount keeps the files
+    ''' already counted.
     ''' </summary>
     Private Sub AutoMoveOrCopy(ByVal strSrc As String,
                   ByVal strDest As String,
          ByVal blnGoAhead As Boolean)
 
-        Dim strFolder As String
-        Dim strDestinationFolder As String
+        Dim strFileName As String
+        Dim strDestinationFile As String
         Dim blnOK As Boolean = False
         lblInfo.Text = "Validating Source Folder: " & strSrc
         Application.DoEvents()
@@ -296,29 +296,29 @@ Public Class frmAutoMove
             Exit Sub
         End If
 
-        Dim D As New System.IO.DirectoryInfo(strSrc)
+        Dim diSource As New System.IO.DirectoryInfo(strSrc)
 
-        Dim allFiles() As System.IO.FileInfo = D.GetFiles() 'GetFiles retrieves only actual files
+        Dim allFiles() As System.IO.FileInfo = diSource.GetFiles() 'GetFiles retrieves only actual files
         Dim objFileInfo As System.IO.FileInfo
         For Each objFileInfo In allFiles
             ' Lower-cased so desktop.ini is skipped whatever its case.
-            strFolder = LCase(objFileInfo.Name)
-            If strFolder = "desktop.ini" Then
+            strFileName = LCase(objFileInfo.Name)
+            If strFileName = "desktop.ini" Then
                 'DON'T COPY DESKTOP.INI FILES
             Else
                 If rbCopy.Checked Then 'We need to copy the file, but only if the destination doesn't already exist
                     Try
                         ' Windows accepts "/" as a separator, so "D:\Pics" & "/" & "a.jpg" gives
                         ' the usable path "D:\Pics/a.jpg".
-                        strDestinationFolder = strDest & "/" & objFileInfo.Name
-                        If My.Computer.FileSystem.FileExists(strDestinationFolder) Then
+                        strDestinationFile = strDest & "/" & objFileInfo.Name
+                        If My.Computer.FileSystem.FileExists(strDestinationFile) Then
                             'DO NOT COPY IF THE FILE ALREADY EXISTS just don't increment the counter
                         Else
                             ' Counted in a dry run too, so the preview matches a real run. If a
                             ' file of the same name appears after the check, the copy throws
                             ' instead of overwriting it.
-                            If blnGoAhead Then My.Computer.FileSystem.CopyFile(objFileInfo.FullName, strDestinationFolder, False) '(Don't overwrite existing files)
-                            intC += 1
+                            If blnGoAhead Then My.Computer.FileSystem.CopyFile(objFileInfo.FullName, strDestinationFile, False) '(Don't overwrite existing files)
+                            intFileCount += 1
                         End If
 
                     Catch ex As Exception
@@ -331,7 +331,7 @@ Public Class frmAutoMove
                         ' Overwrite is False, so a file of the same name in the destination stops
                         ' this folder's move with the message below. A dry run counts every file.
                         If blnGoAhead Then My.Computer.FileSystem.MoveFile(objFileInfo.FullName, strDest & "/" & objFileInfo.Name, False)
-                        intC += 1
+                        intFileCount += 1
 
                     Catch ex As Exception
                         MsgBox("AutoMove move error: " & ex.Message)

@@ -20,7 +20,7 @@ Partial Public Class frmPhotoMove
         Dim strNoExtension As String
         Dim strComp As String
         Dim intValidCount As Integer
-        Dim intSearchLen As Integer
+        Dim intMatchCount As Integer
         Dim strRecord As String
 
         Dim strPathParhname As String
@@ -186,16 +186,16 @@ Partial Public Class frmPhotoMove
             strTmp = LCase(lbModelNoDate.Items(intLoopCnt))
             lblCountingTypes.Text = strTmp
             Application.DoEvents()
-            intSearchLen = 0
+            intMatchCount = 0
             If File.Exists(strPathToFilenamesWithOutValidExifDates) Then
                 For Each strRecord In File.ReadLines(strPathToFilenamesWithOutValidExifDates)
                     strComp = LCase(strRecord)
                     If InStr(strComp, vbTab & strTmp & vbTab) <> 0 Then 'Wanted to add the tab to ensure that it matched only one item
-                        intSearchLen = intSearchLen + 1
+                        intMatchCount = intMatchCount + 1
                     End If
                     intValidCount = intValidCount + 1
                     If intValidCount = 50 Then
-                        lblCountingTypes.Text = intSearchLen.ToString
+                        lblCountingTypes.Text = intMatchCount.ToString
                         Application.DoEvents()
                         intValidCount = 0
                     End If
@@ -203,9 +203,9 @@ Partial Public Class frmPhotoMove
             End If
             ' Keeps the model text in its original case; only the search copy in strTmp is
             ' lower-cased.
-            lbModelNoDate.Items(intLoopCnt) = lbModelNoDate.Items(intLoopCnt) & " (" & intSearchLen.ToString & ")"
+            lbModelNoDate.Items(intLoopCnt) = lbModelNoDate.Items(intLoopCnt) & " (" & intMatchCount.ToString & ")"
             lbModelNoDate.SetItemChecked(intLoopCnt, True)
-            objStreamWriter.WriteLine(Chr(34) & lbModelNoDate.Items(intLoopCnt) & Chr(34) & "," & Chr(34) & intSearchLen.ToString & Chr(34))
+            objStreamWriter.WriteLine(Chr(34) & lbModelNoDate.Items(intLoopCnt) & Chr(34) & "," & Chr(34) & intMatchCount.ToString & Chr(34))
         Next
         objStreamWriter.WriteLine("")
 
@@ -236,24 +236,24 @@ Partial Public Class frmPhotoMove
 
             lblCountingTypes.Text = strTmp
             Application.DoEvents()
-            intSearchLen = 0
+            intMatchCount = 0
             If File.Exists(strPathToFilenamesWithOutValidExifDates) Then
                 For Each strRecord In File.ReadLines(strPathToFilenamesWithOutValidExifDates)
                     strComp = LCase(strRecord)
                     If InStr(strComp, "." & strTmp & vbTab) <> 0 Then 'Wanted to add the tab to ensure that it matched only one item
-                        intSearchLen = intSearchLen + 1
+                        intMatchCount = intMatchCount + 1
                     End If
                     intValidCount = intValidCount + 1
                     If intValidCount = 50 Then
-                        lblCountingTypes.Text = intSearchLen.ToString
+                        lblCountingTypes.Text = intMatchCount.ToString
                         Application.DoEvents()
                         intValidCount = 0
                     End If
                 Next
             End If
-            lbExtNoDate.Items(intLoopCnt) = "." & strTmp & " (" & intSearchLen.ToString & ")"
+            lbExtNoDate.Items(intLoopCnt) = "." & strTmp & " (" & intMatchCount.ToString & ")"
             lbExtNoDate.SetItemChecked(intLoopCnt, True)
-            objStreamWriter.WriteLine(Chr(34) & lbExtNoDate.Items(intLoopCnt) & Chr(34) & "," & Chr(34) & intSearchLen.ToString & Chr(34))
+            objStreamWriter.WriteLine(Chr(34) & lbExtNoDate.Items(intLoopCnt) & Chr(34) & "," & Chr(34) & intMatchCount.ToString & Chr(34))
         Next
         objStreamWriter.WriteLine("")
 
@@ -282,7 +282,7 @@ Partial Public Class frmPhotoMove
             ' already lower case and have no leading dot.
             strTmp = lbExt.Items(intLoopCnt)
             intExtnLen = Len(strTmp)
-            intSearchLen = 0
+            intMatchCount = 0
             If File.Exists(strPathToAllExifFiles) Then
                 For Each strRecord In File.ReadLines(strPathToAllExifFiles)
                     strExifArray = strRecord.Split(New Char() {"|"})
@@ -290,20 +290,20 @@ Partial Public Class frmPhotoMove
                     ' which must end with the file name's extension.
                     strComp = Strings.Right(strExifArray(0), intExtnLen)
                     If LCase(strComp) = strTmp Then
-                        intSearchLen = intSearchLen + 1
+                        intMatchCount = intMatchCount + 1
                     End If
                     intValidCount = intValidCount + 1
                     If intValidCount = 50 Then
-                        lblCountingTypes.Text = intSearchLen.ToString
+                        lblCountingTypes.Text = intMatchCount.ToString
                         Application.DoEvents()
                         intValidCount = 0
                     End If
                 Next
             End If
-            lbExt.Items(intLoopCnt) = "." & strTmp & " (" & intSearchLen.ToString & ")"
+            lbExt.Items(intLoopCnt) = "." & strTmp & " (" & intMatchCount.ToString & ")"
             lbExt.SetItemChecked(intLoopCnt, True)
 
-            objStreamWriter.WriteLine(Chr(34) & lbExt.Items(intLoopCnt) & Chr(34) & "," & Chr(34) & intSearchLen.ToString & Chr(34))
+            objStreamWriter.WriteLine(Chr(34) & lbExt.Items(intLoopCnt) & Chr(34) & "," & Chr(34) & intMatchCount.ToString & Chr(34))
         Next
         objStreamWriter.WriteLine("")
 
@@ -335,26 +335,26 @@ Partial Public Class frmPhotoMove
         intValidCount = 0
         For intLoopCnt = 0 To intExtnCnt - 1
             strTmp = lbModel.Items(intLoopCnt)
-            intSearchLen = 0
+            intMatchCount = 0
             If File.Exists(strPathToAllExifFiles) Then
                 For Each strRecord In File.ReadLines(strPathToAllExifFiles)
                     strExifArray = strRecord.Split(New Char() {"|"})
                     If strExifArray(2) = strTmp Then
-                        intSearchLen = intSearchLen + 1
+                        intMatchCount = intMatchCount + 1
                         ' Unlike the other counting loops, progress advances only on matching
                         ' records here, so the label updates less often.
                         intValidCount = intValidCount + 1
                         If intValidCount = 50 Then
-                            lblCountingTypes.Text = intSearchLen.ToString
+                            lblCountingTypes.Text = intMatchCount.ToString
                             Application.DoEvents()
                             intValidCount = 0
                         End If
                     End If
                 Next
             End If
-            lbModel.Items(intLoopCnt) = strTmp & " (" & intSearchLen.ToString & ")"
+            lbModel.Items(intLoopCnt) = strTmp & " (" & intMatchCount.ToString & ")"
             lbModel.SetItemChecked(intLoopCnt, True)
-            objStreamWriter.WriteLine(Chr(34) & lbModel.Items(intLoopCnt) & Chr(34) & "," & Chr(34) & intSearchLen.ToString & Chr(34))
+            objStreamWriter.WriteLine(Chr(34) & lbModel.Items(intLoopCnt) & Chr(34) & "," & Chr(34) & intMatchCount.ToString & Chr(34))
         Next
         objStreamWriter.WriteLine("")
 

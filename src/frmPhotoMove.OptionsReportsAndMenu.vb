@@ -217,21 +217,21 @@ Partial Public Class frmPhotoMove
     'Get Extension Counts - Copied from free version - Determines the number and type of extensions present
     'Copied into here - March 31, 2023
     '
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles cmdCountExt.Click
+    Private Sub cmdCountExt_Click(sender As Object, e As EventArgs) Handles cmdCountExt.Click
         '
         'I want this to allow us to rip through a folder and count the number of incidences of each type of file extension.
         'Do not include folders.
         '
         Dim strReport As String
-        Dim lngTotalCount As Integer
-        Dim lngMostCharsInExt As Integer
+        Dim intTotalCount As Integer
+        Dim intMostCharsInExt As Integer
 
         strReport = ""
 
         ' intExtTypeCnt is reset together with the arrays, so it counts only the extensions
         ' found in this scan.
         intExtTypeCnt = 0
-        lngTotalCount = 0
+        intTotalCount = 0
         ' Reallocating clears both arrays, so every name starts empty and every count zero.
         ' That gives 501 slots, indexes 0 to 500.
         ReDim astrExtName(500)
@@ -241,7 +241,7 @@ Partial Public Class frmPhotoMove
         frmErrorMsg.lblErrorTitle.Text = "Extension Counts"
         frmErrorMsg.Text = "Extension Counts"
 
-        lngMostCharsInExt = 0
+        intMostCharsInExt = 0
         '
         'Find longest extension so we can right justify the extension and line up the counts
         '
@@ -251,8 +251,8 @@ Partial Public Class frmPhotoMove
             If astrExtName(intCnt) = ".blank3dl3ls0rj30oslkero2ldo4swlkj54367" Then
                 astrExtName(intCnt) = "."
             End If
-            If Len(astrExtName(intCnt)) > lngMostCharsInExt Then
-                lngMostCharsInExt = Len(astrExtName(intCnt))
+            If Len(astrExtName(intCnt)) > intMostCharsInExt Then
+                intMostCharsInExt = Len(astrExtName(intCnt))
             End If
         Next
         '
@@ -261,20 +261,20 @@ Partial Public Class frmPhotoMove
         For intCnt = 0 To intExtTypeCnt - 1
             ' Pads each name on the right and cuts it to the longest length, so the tabs after
             ' them line up. Example: longest ".jpeg" (5), so ".cr2" becomes ".cr2 ".
-            astrExtName(intCnt) = Mid(astrExtName(intCnt) + Space(lngMostCharsInExt), 1, lngMostCharsInExt)
+            astrExtName(intCnt) = Mid(astrExtName(intCnt) + Space(intMostCharsInExt), 1, intMostCharsInExt)
         Next
 
         frmErrorMsg.txtErrorMsg.Text = ""
         For intCnt = 0 To intExtTypeCnt - 1
             strReport = strReport & astrExtName(intCnt) & vbTab & aintExtCount(intCnt) & vbCrLf
-            lngTotalCount += CDbl(aintExtCount(intCnt))
+            intTotalCount += CDbl(aintExtCount(intCnt))
         Next
 
         ' "Total" is five characters. A width of at least 5 keeps the Space argument from
         ' going negative. Example: longest ".jpg" (4) gives width 5 and Space(0).
-        If lngMostCharsInExt < 5 Then lngMostCharsInExt = 5
+        If intMostCharsInExt < 5 Then intMostCharsInExt = 5
 
-        strReport = strReport & "Total" & Space(lngMostCharsInExt - 5) & vbTab & lngTotalCount.ToString
+        strReport = strReport & "Total" & Space(intMostCharsInExt - 5) & vbTab & intTotalCount.ToString
 
         frmErrorMsg.txtErrorMsg.Text = strReport
 
@@ -445,7 +445,7 @@ Partial Public Class frmPhotoMove
     Private Sub FormatThisStringIntoEqualColumnsForOutputAsAReport(ByRef strLines As String)
         'Nov 8, 2022 7:45 AM
 
-        Dim strSplitedLine() As String
+        Dim strSplitLine() As String
         ' Holds widths for at most eleven tab-separated columns, indexes 0 to 10.
         Dim aintColumnWidth(10) As Integer
         Dim intLineCnt As Integer
@@ -464,11 +464,11 @@ Partial Public Class frmPhotoMove
         'Split into strings, determine the largest chars in each column
         '
         For intLineCnt = 0 To strLinesForSplit.Count - 1
-            strSplitedLine = strLinesForSplit(intLineCnt).Split(vbTab)
-            For intBoxId = 0 To strSplitedLine.Count - 1
+            strSplitLine = strLinesForSplit(intLineCnt).Split(vbTab)
+            For intBoxId = 0 To strSplitLine.Count - 1
                 ' Widths are measured on the trimmed text, the same text written out in the
                 ' second pass.
-                intThisNum = Trim(strSplitedLine(intBoxId)).Length
+                intThisNum = Trim(strSplitLine(intBoxId)).Length
                 If aintColumnWidth(intBoxId) < intThisNum Then
                     aintColumnWidth(intBoxId) = intThisNum
                 End If
@@ -477,15 +477,15 @@ Partial Public Class frmPhotoMove
         '
         'Replace vTabs with enough spaces to make each column the same width.
         '
-        Dim inSpacesNeeded As Integer
+        Dim intSpacesNeeded As Integer
         For intLineCnt = 0 To strLinesForSplit.Count - 1
-            strSplitedLine = strLinesForSplit(intLineCnt).Split(vbTab)
-            For intBoxId = 0 To strSplitedLine.Count - 1
+            strSplitLine = strLinesForSplit(intLineCnt).Split(vbTab)
+            For intBoxId = 0 To strSplitLine.Count - 1
                 ' The extra 1 leaves at least one space after the widest entry. Example:
                 ' column width 7 and entry "jpg" (3) gives 5 spaces.
-                inSpacesNeeded = aintColumnWidth(intBoxId) - Trim(strSplitedLine(intBoxId)).Length + 1
+                intSpacesNeeded = aintColumnWidth(intBoxId) - Trim(strSplitLine(intBoxId)).Length + 1
                 ' Every field, the last one included, is followed by its padding and a tab.
-                strLines = strLines & Trim(strSplitedLine(intBoxId)) & Space(inSpacesNeeded) & vbTab
+                strLines = strLines & Trim(strSplitLine(intBoxId)) & Space(intSpacesNeeded) & vbTab
             Next
             strLines = strLines & vbCrLf
         Next

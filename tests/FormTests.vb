@@ -123,13 +123,13 @@ Public Class FormTests
         Next
         Dim frm As frmPhotoMove = NewPhotoMoveForm(strIn, "")
 
-        Dim lstDialogs = DialogsDuring(Sub() CallPrivate(frm, "Button3_Click", Nothing, EventArgs.Empty))
+        Dim lstDialogs = DialogsDuring(Sub() CallPrivate(frm, "cmdCountExt_Click", Nothing, EventArgs.Empty))
 
         Assert.Equal({"Extension Counts: Close"}, lstDialogs.Select(Function(s) s.Split(vbLf)(0)))
         Assert.Equal(".jpg" & vbTab & "3" & vbCrLf & ".cr2" & vbTab & "1" & vbCrLf & ".   " & vbTab & "1" & vbCrLf & "Total" & vbTab & "5", PhotoMove.My.MyProject.Forms.frmErrorMsg.txtErrorMsg.Text)
 
         frm.txtInputDir.Text = ""
-        lstDialogs = DialogsDuring(Sub() CallPrivate(frm, "Button3_Click", Nothing, EventArgs.Empty))
+        lstDialogs = DialogsDuring(Sub() CallPrivate(frm, "cmdCountExt_Click", Nothing, EventArgs.Empty))
 
         Assert.Equal({"PhotoMove: The specified path is not of a legal form (empty).", "Extension Counts: Close"}, lstDialogs.Select(Function(s) s.Split(vbLf)(0)))
         Assert.Equal("Total" & vbTab & "0", PhotoMove.My.MyProject.Forms.frmErrorMsg.txtErrorMsg.Text)

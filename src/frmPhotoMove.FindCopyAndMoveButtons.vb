@@ -9,23 +9,12 @@ Partial Public Class frmPhotoMove
         Dim intExtnLen As Integer = 0
         Dim strTmp As String = ""
         Dim strExifArray() As String
-        Dim strFileInfo() As String
-        Dim strAllExifData As String = ""
-        Dim strExt As String
         Dim strCurInpName As String = txtInputDir.Text
         Dim objStreamWriter As StreamWriter
-
-        Dim strGetFilesArray() As String
-        Dim intIdx1 As Integer
-        Dim strNoExtension As String
         Dim strComp As String
         Dim intValidCount As Integer
         Dim intMatchCount As Integer
         Dim strRecord As String
-
-        Dim strPathParhname As String
-        Dim strPathFilename As String
-        Dim intXcnt As Integer
 
         AddThisToErrorReport("cmdFindPhotos clicked." & vbCrLf)
         'Set Global Vars:

@@ -7,10 +7,6 @@ Imports System.ComponentModel
 Partial Public Class frmPhotoMove
     Inherits System.Windows.Forms.Form
 
-
-#Region "Windows Form Designer generated code "
-#End Region
-
     Private Sub RunPHExifTool(ByVal strParentDir As Object)
         Dim strExifToolCmd As String
 
@@ -387,8 +383,7 @@ Partial Public Class frmPhotoMove
         Dim blnDateIsValid As Boolean = False
         Dim blnIsMovFile As Boolean = False
 
-        Dim strTag As String = ""
-        Dim strTagFormatted As String = Trim((Mid((strReadTextLineOrig), 1, 32)))
+        Dim strTagFormatted As String = Trim(Mid(strReadTextLineOrig, 1, 32))
 
         Do While (Not strReadTextLineOrig Is Nothing)
             blnLineHandled = False
@@ -727,7 +722,7 @@ NextSectionOfCode:
             ' Get ready to process the next line of text read in
             ' ---------------------------
             ' strTagFormatted drives the action in the next Select sub
-            strTagFormatted = Trim(Mid((strReadTextLineOrig), 1, 32))
+            strTagFormatted = Trim(Mid(strReadTextLineOrig, 1, 32))
 
             blnDateIsValid = False
         Loop    ' loop while not EOF

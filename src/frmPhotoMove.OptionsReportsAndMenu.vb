@@ -1,12 +1,9 @@
-Imports System.Drawing.Bitmap
 Imports System.ComponentModel
 Imports System.IO
 Imports PhotoMove.Glob
 
 Partial Public Class frmPhotoMove
     Inherits System.Windows.Forms.Form
-
-    'Required by the Windows Form Designer
 
     '
     'Does This File Exist? IO
@@ -88,7 +85,6 @@ Partial Public Class frmPhotoMove
 
         ' Every file under this folder is deleted first, so the folder pass below only has
         ' empty folders to remove.
-        diDirInfo = New DirectoryInfo("J:\DeleteThisAnytime")
         diDirInfo = New DirectoryInfo("J:\DeleteThisAnytime")
 
         If diDirInfo.Exists Then

@@ -175,7 +175,6 @@ Partial Public Class frmPhotoMove
         ' above 0 throws ArgumentOutOfRangeException.
         Me.cboCollisionAction.SelectedIndex = My.Settings.CollisionActionIndex
 
-        Dim strTestString = "c"
         If blnIsRunningFromCommandLine Then
             ProcessCommandLine()
 
@@ -183,8 +182,6 @@ Partial Public Class frmPhotoMove
 
         blnInitializingProgram = False
 
-        Dim iWide = Screen.PrimaryScreen.Bounds.Width
-        Dim iTall = Screen.PrimaryScreen.Bounds.Height
         Application.DoEvents()
 
         If Me.AutoMoveToolStripMenuItem.Visible = True Then
